@@ -1,0 +1,11 @@
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.PingPong.F_main
+        End Sub
+
+    End Class
+
+End Namespace
