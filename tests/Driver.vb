@@ -49,15 +49,11 @@ Module Driver
         Return opened
     End Function
 
-    ''' <summary>Answers a message box with result, and a dialog of the program by its OK button.</summary>
+    ''' <summary>Answers a dialog of the program by its OK button, and a message box with result.</summary>
     Function Reply(result As DialogResult) As Action(Of Form)
         Return Sub(f)
-                   If TypeOf f Is F_add_adr Then
-                       CType(f, F_add_adr).OK_Button.PerformClick()
-                   ElseIf TypeOf f Is F_rec Then
-                       CType(f, F_rec).OK_Button.PerformClick()
-                   ElseIf TypeOf f Is F_set_vnd Then
-                       CType(f, F_set_vnd).OK_Button.PerformClick()
+                   If f.GetType().Assembly Is GetType(F_main).Assembly Then
+                       f.AcceptButton.PerformClick()
                    Else
                        f.DialogResult = result
                    End If
@@ -67,6 +63,15 @@ Module Driver
     Sub Remove(name As String)
         File.Delete(Path.Combine(Folder, name))
     End Sub
+
+    ''' <summary>A small oui.txt: "(hex)" lines in ascending order, with the other kinds of line between them.</summary>
+    Public ReadOnly Oui As String() = {
+        "OUI/MA-L" & vbTab & vbTab & vbTab & "Organization",
+        "00-11-22   (hex)" & vbTab & vbTab & "Example Devices",
+        "001122     (base 16)" & vbTab & vbTab & "Example Devices",
+        vbTab & vbTab & vbTab & vbTab & "1 Example Street",
+        "AA-BB-CC   (hex)" & vbTab & vbTab & "Test Host Networks Incorporated",
+        "F0-0F-00   (hex)" & vbTab & vbTab & "Last Example"}
 
     ''' <summary>Writes oui.txt and turns it into vender.dt through the vendor import.</summary>
     Sub ImportVendors(m As F_main, ParamArray oui() As String)
