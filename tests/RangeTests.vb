@@ -44,13 +44,13 @@ Public Class RangeTests
                        m.LST_adr.Items.AddRange({"127.000.000.001～127.000.000.003", "127.000.000.005～127.000.000.006"})
                        Assert.Empty(Answering(Reply(DialogResult.Yes), Sub() m.B_del_adr.PerformClick()))
 
-                       m.LST_adr.SelectedIndex = 0
+                       m.LST_adr.SelectedIndex = 1
                        Answering(Reply(DialogResult.No), Sub() m.B_del_adr.PerformClick())
                        Assert.Equal(2, m.LST_adr.Items.Count)
 
-                       m.LST_adr.SelectedIndex = 0
+                       m.LST_adr.SelectedIndex = 1
                        Answering(Reply(DialogResult.Yes), Sub() m.B_del_adr.PerformClick())
-                       Assert.Equal({"127.000.000.005～127.000.000.006"}, m.LST_adr.Items.Cast(Of String))
+                       Assert.Equal({"127.000.000.001～127.000.000.003"}, m.LST_adr.Items.Cast(Of String))
                    End Sub)
     End Sub
 

@@ -7,12 +7,12 @@ Public Class StartTests
         Dim loaded As Object() = Nothing
         Dim opened = Answering(Sub(f)
                                    Dim m = CType(f, F_main)
-                                   loaded = {m.NUD_retry.Value, m.NUD_timeout.Value, m.LST_adr.Items.Cast(Of String).ToArray(), m.venderdt, m.Text}
+                                   loaded = {m.NUD_retry.Value, m.NUD_timeout.Value, m.LST_adr.Items.Cast(Of String).ToArray(), m.venderdt, m.Text, m Is Window()}
                                    m.Close()
                                End Sub, Sub() PingPong.My.MyApplication.Main(New String() {}))
 
         Assert.IsType(Of F_main)(opened.Single())
-        Assert.Equal(New Object() {3D, 400D, New String() {"127.000.000.001～127.000.000.002"}, True, "PingPong1.01"}, loaded)
+        Assert.Equal(New Object() {3D, 400D, New String() {"127.000.000.001～127.000.000.002"}, True, "PingPong1.01", True}, loaded)
     End Sub
 
     <Fact>
