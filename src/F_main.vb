@@ -200,7 +200,7 @@ Public Class F_main
 
         Catch ex
             MsgBox("エラーが発生しました。", vbOKOnly, "PingPongメッセージ")
-            Debugger.Break()
+            If Debugger.IsAttached Then Debugger.Break()
         End Try
 
         ' Any nonzero reply count counts as True.
@@ -389,7 +389,7 @@ Public Class F_main
         FileOpen(1, dtnm, OpenMode.Random, , , Len(v))
         ' Records are numbered from 1. The binary search needs vender.dt sorted ascending by the
         ' mac field as string comparison.
-        BinSearch(mackey, 1, filelen \ 34 + 1)
+        BinSearch(mackey, 1, filelen \ 34)
         FileClose(1)
 
     End Sub
