@@ -17,8 +17,6 @@ Public Class F_set_vnd
         Dim vender As macvender '1行分のMACアドレス&ベンダーデータ（固定長データ）
         Dim rno As Integer
 
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
-
         str = System.Windows.Forms.Application.StartupPath
         If ("\").Equals(str.Substring(str.Length - 1, 1)) Then
             oui = str & "oui.txt"
@@ -33,11 +31,14 @@ Public Class F_set_vnd
             Return
         End If
 
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+
         Me.Text = "ベンダー情報取込中"
 
         ' Random-access records are numbered from 1.
         rno = 1
         FileOpen(1, oui, OpenMode.Input)                            'ベンダーデータ入力
+        System.IO.File.Delete(vnddt)                                '前回の取込分を消す
         FileOpen(2, vnddt, OpenMode.Random, , , Len(vender))        'ベンダーデータ出力
         While Not EOF(1)
             str = LineInput(1)

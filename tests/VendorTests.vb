@@ -17,7 +17,11 @@ Public Class VendorTests
         Remove("vender.dt")
         Remove("oui.txt")
         WithWindow(Sub(m)
-                       Dim opened = Answering(Reply(DialogResult.OK), Sub() m.B_mk_vender.PerformClick())
+                       ' The dialog stays open after the message, so that oui.txt can be put in place; Cancel leaves it.
+                       Dim opened = Answering(Sub(f)
+                                                  Reply(DialogResult.OK)(f)
+                                                  If TypeOf f Is F_set_vnd Then CType(f, F_set_vnd).Cancel_Button.PerformClick()
+                                              End Sub, Sub() m.B_mk_vender.PerformClick())
                        Assert.IsType(Of F_set_vnd)(opened(0))
                        Assert.Equal("PingPongメッセージ", opened(1).Text)
                        Assert.False(m.venderdt)
