@@ -75,7 +75,6 @@ Module Driver
 
     ''' <summary>Writes oui.txt and turns it into vender.dt through the vendor import.</summary>
     Sub ImportVendors(m As F_main, ParamArray oui() As String)
-        Remove("vender.dt")
         File.WriteAllLines(Path.Combine(Folder, "oui.txt"), oui)
         Answering(Reply(DialogResult.OK), Sub() m.B_mk_vender.PerformClick())
     End Sub
