@@ -82,7 +82,7 @@ Public Class F_main
         cancelflg = False
         b_off()
 
-        L_stime.Text() = Format(Now, "yyyy/MM/dd HH:mm:ss")
+        L_stime.Text = Format(Now, "yyyy/MM/dd HH:mm:ss")
         LST_res.Items.Clear()
         LST_res.Refresh()
         B_stp_ping.Focus()
@@ -238,7 +238,7 @@ Public Class F_main
         imacaddrlen = byMacAddr.Length
 
         Dim ipnum As Integer = BitConverter.ToInt32(destip.GetAddressBytes(), 0)
-        Dim lres As Integer = SendARP(ipnum, 0, byMacAddr, imacaddrlen)
+        SendARP(ipnum, 0, byMacAddr, imacaddrlen)
 
         result = BitConverter.ToString(byMacAddr, 0, 6)
 
@@ -313,7 +313,6 @@ Public Class F_main
         End If
 
         If File.Exists(dtnm) Then
-            tx = ""
             rdr = New IO.StreamReader(dtnm)
             tx = rdr.ReadLine
             If tx IsNot Nothing Then
@@ -389,7 +388,7 @@ Public Class F_main
         FileOpen(1, dtnm, OpenMode.Random, , , Len(v))
         ' Records are numbered from 1. The binary search needs vender.dt sorted ascending by the
         ' mac field as string comparison.
-        BinSearch(mackey, 1, filelen \ 34)
+        BinSearch(mackey, 1, filelen \ Len(v))
         FileClose(1)
 
     End Sub
@@ -422,7 +421,7 @@ Public Class F_main
         If LST_res.Items.Count <= 0 Then Exit Sub
 
         Dim F_dlg As F_rec
-        F_dlg = New PingPong.F_rec
+        F_dlg = New F_rec
 
         F_dlg.ShowDialog(Me)
         F_dlg.Dispose()
